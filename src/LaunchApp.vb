@@ -21,7 +21,7 @@ Public Module LaunchApp
 
 
     Public Sub Main()
-        Dim strAlamat = "www.updates.example"
+        Dim strAlamat = My.Settings.UpdateServer
         strinfo = "http://" & strAlamat & "/APPUPDATE/Info.txt"
         strReadXML = "http://" & strAlamat & "/APPUPDATE/X2/UpdateX2.xml"
         strPathDown = "http://" & strAlamat & "/APPUPDATE/X2/"
