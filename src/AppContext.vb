@@ -10,6 +10,7 @@ Public Class AppContext
         Tray = New NotifyIcon With {.Icon = My.Resources.TrayIcon, .Text = "AutoUpdateX2", .ContextMenuStrip = New ContextMenuStrip()}
         Tray.ContextMenuStrip.Items.AddRange({LogMenuItem, ExitMenuItem})
         Tray.Visible = True
+        AddHandler Application.ApplicationExit, AddressOf HideTray
 
         'start the hidden update check
         FormAwal.Show()
@@ -23,7 +24,11 @@ Public Class AppContext
     End Sub
 
     Private Sub ExitMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitMenuItem.Click
-        Tray.Visible = False
         OtherMethods.ExitApplication()
+    End Sub
+
+    'take the icon out of the tray however the program exits
+    Private Sub HideTray(ByVal sender As Object, ByVal e As EventArgs)
+        Tray.Visible = False
     End Sub
 End Class
