@@ -2,7 +2,6 @@
 ' It keeps the database that the connection string's Data Source names as an SQLite file and hands
 ' the SQL on to SQLite through Mono.Data.Sqlite. Parameters bind by position to ?, as in OLE DB.
 ' Only the members that the program calls are here.
-Imports System.Collections.Generic
 Imports System.Data.Common
 Imports Mono.Data.Sqlite
 
