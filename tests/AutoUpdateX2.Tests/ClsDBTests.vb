@@ -6,6 +6,7 @@ Public Class ClsDBTests
         Dim db As New ClsDB
         Assert.Equal("", db.getVer())
         Assert.False(db.getExistVer("X2_1_0"))
+        Assert.Equal("", db.GetLastUpdate())
 
         db.execute("insert into lastUpdate(version,tglUpdate,jamUpdate,status) values('X2_1_0','2026-11-01','08:00:00',1)")
         db.execute("insert into lastUpdate(version,tglUpdate,jamUpdate,status) values('X2_1_1','2026-12-01','09:30:00',1)")

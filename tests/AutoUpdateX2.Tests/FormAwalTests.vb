@@ -22,7 +22,6 @@ Public Class FormAwalTests
 
         Call New ClsDB().execute("UPDATE lastUpdate set status=1")
         Tick(check)
-        PumpUntil(Function() False, 1)
         closer.Stop()
         Assert.Equal({"X2_1_1"}, shown)
         Assert.True(check.Timer1.Enabled)
