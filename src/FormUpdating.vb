@@ -20,6 +20,7 @@ Public Class FormUpdating
             DB.execute("UPDATE lastUpdate set status=1 WHERE version='" & Replace(strPubVer, "'", "''") & "'")
         Catch ex As Exception
             Label2.Text = "Exception: " + ex.ToString()
+            Throw
 
         End Try
     End Sub
@@ -44,6 +45,7 @@ Public Class FormUpdating
                 p.StartInfo.Arguments = VerXML
                 p.Start()
                 p.WaitForExit()
+                p.Dispose()
 
                 FormAwal.Close()
                 PopupForm.Close()

@@ -95,7 +95,14 @@ Public Class PopupForm
 
     Private Sub PopupForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Location = New Point(Screen.PrimaryScreen.WorkingArea.Width - Me.Width, Screen.PrimaryScreen.WorkingArea.Height - Me.Height)
-        readXml()
+        Try
+            readXml()
+        Catch ex As Exception
+            ClsDB.dumLog(ex.Message)
+            Timer1.Stop()
+            Me.Close()
+            Return
+        End Try
         Timer1.Start()
         FormAwal.Timer1.Enabled = False
         FormAwal.Visible = False
@@ -120,6 +127,7 @@ Public Class PopupForm
             Thread.Sleep(100)
             Application.DoEvents()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -148,6 +156,7 @@ Public Class PopupForm
             Thread.Sleep(100)
             Application.DoEvents()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -161,7 +170,6 @@ Public Class PopupForm
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.DialogResult = Windows.Forms.DialogResult.Abort
         Me.Close()
-        Thread.Sleep(10000)
         FormAwal.Timer1.Start()
     End Sub
 End Class

@@ -34,5 +34,13 @@ Public Class FormAwalTests
         Tick(check)
         Assert.Contains(LaunchApp.strReadXML, File.ReadAllText(Path.Combine(Folder, "ErrorLog.txt")))
         Assert.True(check.Timer1.Enabled)
+
+        'the update file is missing: the popup closes, nothing is recorded and the next tick tries again
+        Publish()
+        File.Delete(Path.Combine(New Uri(LaunchApp.strPathDown).LocalPath, "X2_1_1.zip"))
+        Tick(check)
+        Assert.Contains("X2_1_1.zip", File.ReadAllText(Path.Combine(Folder, "ErrorLog.txt")))
+        Assert.False(New ClsDB().getExistVer("X2_1_1"))
+        Assert.True(check.Timer1.Enabled)
     End Sub
 End Class

@@ -2,7 +2,7 @@ Public Class PopupFormTests
     Inherits ProgramFolder
 
     <Fact>
-    Public Sub ReadXmlRecordsTheUpdateOnceAndFillsThePopup()
+    Public Sub ReadXmlRecordsTheUpdateOnceFillsThePopupAndCancelClosesIt()
         LaunchApp.strXml = Publish()
         LaunchApp.strFile = "X2_1_1.zip"
         Dim popup As New PopupForm
@@ -21,5 +21,13 @@ Public Class PopupFormTests
         log.Show()
         Assert.Equal(1, log.ListView1.Items.Count)
         Assert.Equal("Claim list loads faster;  Asset register exports to Excel;  ", log.ListView1.Items(0).SubItems(3).Text)
+
+        'Cancel closes the popup at once
+        popup.Show()
+        Dim clock = Stopwatch.StartNew()
+        popup.Button1.PerformClick()
+        Assert.True(clock.ElapsedMilliseconds < 5000)
+        Assert.True(popup.IsDisposed)
+        Global.AutoUpdateX2.My.MyProject.Forms.FormAwal.Dispose()
     End Sub
 End Class
