@@ -38,16 +38,16 @@ Public Class PopupForm
         Dim clsDBx As New ClsDB
         LaunchApp.VerXML = clsDBx.getVer()
         XmlDoc.LoadXml(LaunchApp.strXml)
-        Dim XmlNode As XmlNodeList = XmlDoc.DocumentElement.SelectNodes("/Update/" & LaunchApp.VerXML & "/Header")
-        Dim node As XmlNode = XmlNode.Item(0)
-        If XmlNode.Count > 0 Then
+        Dim XmlNodes As XmlNodeList = XmlDoc.DocumentElement.SelectNodes("/Update/" & LaunchApp.VerXML & "/Header")
+        Dim node As XmlNode = XmlNodes.Item(0)
+        If XmlNodes.Count > 0 Then
             txtver.Text = node.SelectSingleNode("Version").InnerText
             LaunchApp.strPubVer = txtver.Text 'store the version from web server to a global variable
             txtlast.Text = node.SelectSingleNode("TanggalUpdate").InnerText
             txtjam.Text = node.SelectSingleNode("JamUpdate").InnerText
 
-            XmlNode = Nothing
-            XmlNode = XmlDoc.DocumentElement.SelectNodes("/Update/" & LaunchApp.VerXML & "/Detail/Details") 'first node
+            XmlNodes = Nothing
+            XmlNodes = XmlDoc.DocumentElement.SelectNodes("/Update/" & LaunchApp.VerXML & "/Detail/Details") 'first node
             Dim detailUpdate As String
             Dim strjnsAplikasi As String
             Dim strjnsUpdate As String
@@ -61,7 +61,7 @@ Public Class PopupForm
                 clsDBx.execute(sqlx)
                 IDLast = clsDBx.GetLastUpdate()
                 LaunchApp.descript = ""
-                For Each node1 As XmlNode In XmlNode
+                For Each node1 As XmlNode In XmlNodes
                     strjnsAplikasi = node1.SelectSingleNode("JenisAplikasi").InnerText
                     strjnsUpdate = node1.SelectSingleNode("JenisUpdate").InnerText
                     detailUpdate = node1.SelectSingleNode("Description").InnerText
